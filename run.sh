@@ -1,13 +1,24 @@
 #!/usr/bin/env bash
-# Installs what a clean machine lacks, builds, then runs the tests
+# Installs what a clean machine lacks, sets up a printer, builds, then runs the tests
 # (`bash run.sh test`) or starts one program (`bash run.sh 001_vbimage`, `bash run.sh 002_vbprint`).
 set -euo pipefail
 cd "$(dirname "$0")"
 
-packages="mono-complete xvfb xauth"
+packages="mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils"
 if ! dpkg -s $packages >/dev/null 2>&1; then
   apt-get update
   DEBIAN_FRONTEND=noninteractive apt-get install -y $packages
+fi
+
+# Under Mono, printing goes through CUPS. Start it when it isn't running; where there is no default
+# printer, add one that writes each job as a PDF into $HOME/PDF.
+if ! lpstat -r | grep -q "is running"; then
+  /usr/sbin/cupsd
+  until lpstat -r | grep -q "is running"; do sleep 0.2; done
+fi
+if ! lpstat -d | grep -q "destination:"; then
+  lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+  lpadmin -d PDF
 fi
 
 # The programs need a display: without one they run in a virtual one.
