@@ -207,7 +207,11 @@ Public Class SmartCodeDeveloperControl
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         MyBase.OnPaint(e)
-        If Verify() = 0 Then Draw(e.Graphics)
+        Try
+            Draw(e.Graphics)
+        Catch ex As ArgumentException
+            ' Data that can't be encoded shows no barcode; Verify tells why.
+        End Try
     End Sub
 
     ''' <summary>Saves an image of the control, as it shows on screen, in the given format.</summary>
