@@ -71,6 +71,8 @@ Public Class Form1
 
         'Show the dialog.
         ppdv.ShowDialog()
+        ppdv.Dispose()
+        pd.Dispose()
 
     End Sub
 
