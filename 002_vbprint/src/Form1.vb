@@ -22,7 +22,6 @@ Public Class Form1
         Dim i As Integer
         Dim il As System.Drawing.Imaging.Metafile
         Dim data As String = "123"
-        Dim retval As Integer
 
         'Print three barcodes, one below the other.
         For i = 0 To 2
@@ -37,7 +36,7 @@ Public Class Form1
             ' Set the data before taking the metafile, so each pass draws its own value and not
             ' the previous one.
             SmartCodeDeveloperControl1.BarcodeData = data
-            retval = SmartCodeDeveloperControl1.Verify()
+            SmartCodeDeveloperControl1.Verify()
             il = SmartCodeDeveloperControl1.GetMetaFile()
             gr.DrawImage(il, x, y)
             ' The next barcode starts below this one's height plus a 30-unit gap.
