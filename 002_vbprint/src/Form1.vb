@@ -20,7 +20,7 @@ Public Class Form1
         Dim y As Single = 0
         x = 0
         Dim i As Integer
-        Dim il As System.Drawing.Imaging.Metafile
+        Dim barcodeImage As System.Drawing.Imaging.Metafile
         Dim data As String = "123"
 
         'Print three barcodes, one below the other.
@@ -37,10 +37,10 @@ Public Class Form1
             ' the previous one.
             SmartCodeDeveloperControl1.BarcodeData = data
             SmartCodeDeveloperControl1.Verify()
-            il = SmartCodeDeveloperControl1.GetMetaFile()
-            gr.DrawImage(il, x, y)
+            barcodeImage = SmartCodeDeveloperControl1.GetMetaFile()
+            gr.DrawImage(barcodeImage, x, y)
             ' The next barcode starts below this one's height plus a 30-unit gap.
-            y = y + il.Height + 30
+            y = y + barcodeImage.Height + 30
         Next
 
     End Sub
